@@ -165,4 +165,8 @@ Public Class Form1
         Me.Close()
     End Sub
 
+    Private Sub AboutToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AboutToolStripMenuItem.Click
+        MsgBox(Me.Text)
+    End Sub
+
 End Class
