@@ -133,9 +133,9 @@ Public Class Form1
         Dim Size As Integer = tbxMinSize.Text
 
         For Each foundFile As String In My.Computer.FileSystem.GetFiles(tbxfolder.Text, FileIO.SearchOption.SearchAllSubDirectories, "*.*")
-            ' Only the ".jpg" extension counts as JPEG here; every other file, including ".jpeg",
-            ' takes the non-JPEG branch.
-            If System.Text.RegularExpressions.Regex.IsMatch(foundFile, "\.jpg$", System.Text.RegularExpressions.RegexOptions.IgnoreCase) Then
+            ' The ".jpg" and ".jpeg" extensions count as JPEG here; every other file takes the
+            ' non-JPEG branch.
+            If System.Text.RegularExpressions.Regex.IsMatch(foundFile, "\.jpe?g$", System.Text.RegularExpressions.RegexOptions.IgnoreCase) Then
                 ShowImageIfSizeLessThan(foundFile, Size)
             Else
                 If cbxdeletenonjpeg.Checked Then CheckedListBox1.Items.Add(foundFile, True)

@@ -16,7 +16,7 @@ Public Class Form1Tests
         MakeJpeg(Path.Combine(Folder, "wide.jpg"), 640, 300)
         MakeJpeg(Path.Combine(Folder, "big.jpg"), 400, 400)
         MakeJpeg(Path.Combine(Folder, "sub", "tall.JPG"), 100, 500)
-        MakeJpeg(Path.Combine(Folder, "tiny.jpeg"), 10, 10)
+        MakeJpeg(Path.Combine(Folder, "large.jpeg"), 400, 400)
         File.WriteAllText(Path.Combine(Folder, "notes.txt"), "not an image")
     End Sub
 
@@ -59,13 +59,13 @@ Public Class Form1Tests
     <Fact>
     Public Sub SelectFilesChecksJpegsWithASideAtMostTheSize()
         Dim form = ScannedForm(False)
-        Assert.Equal("big.jpg,tall.JPG,wide.jpg", Names(form.CheckedListBox1.Items))
+        Assert.Equal("big.jpg,large.jpeg,tall.JPG,wide.jpg", Names(form.CheckedListBox1.Items))
         Assert.Equal("tall.JPG,wide.jpg", Names(form.CheckedListBox1.CheckedItems))
-        Assert.Equal({"5", "2", "1"}, {form.tbxtotal.Text, form.tbxsmall.Text, form.tbxapproved.Text})
+        Assert.Equal({"5", "2", "2"}, {form.tbxtotal.Text, form.tbxsmall.Text, form.tbxapproved.Text})
 
         form = ScannedForm(True)
-        Assert.Equal("big.jpg,notes.txt,tall.JPG,tiny.jpeg,wide.jpg", Names(form.CheckedListBox1.Items))
-        Assert.Equal("notes.txt,tall.JPG,tiny.jpeg,wide.jpg", Names(form.CheckedListBox1.CheckedItems))
+        Assert.Equal("big.jpg,large.jpeg,notes.txt,tall.JPG,wide.jpg", Names(form.CheckedListBox1.Items))
+        Assert.Equal("notes.txt,tall.JPG,wide.jpg", Names(form.CheckedListBox1.CheckedItems))
         Assert.Equal("5", form.tbxtotal.Text)
     End Sub
 
@@ -74,12 +74,12 @@ Public Class Form1Tests
         Dim form = ScannedForm(False)
         Raise(form.btndelete, "OnClick")
         Assert.Equal(0, form.CheckedListBox1.Items.Count)
-        Assert.Equal("big.jpg,notes.txt,tiny.jpeg", FilesLeft())
+        Assert.Equal("big.jpg,large.jpeg,notes.txt", FilesLeft())
     End Sub
 
     <Theory>
-    <InlineData("-jpeg", "big.jpg,notes.txt,tiny.jpeg")>
-    <InlineData("-all", "big.jpg")>
+    <InlineData("-jpeg", "big.jpg,large.jpeg,notes.txt")>
+    <InlineData("-all", "big.jpg,large.jpeg")>
     Public Sub CommandLineDeletesAndExits(ByVal selection As String, ByVal kept As String)
         Dim program = Process.Start(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "ThumbnailRemover.exe"), selection + " -delete 300 """ + Folder + """")
         Assert.True(program.WaitForExit(60000))
