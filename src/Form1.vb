@@ -130,7 +130,13 @@ Public Class Form1
         approved = 0
         tbxapproved.Text = approved
         CheckedListBox1.Items.Clear()
-        Dim Size As Integer = tbxMinSize.Text
+        Dim Size As Integer
+        Try
+            Size = tbxMinSize.Text
+        Catch
+            MsgBox("Min. image size is not a number: " + tbxMinSize.Text)
+            Return
+        End Try
 
         For Each foundFile As String In My.Computer.FileSystem.GetFiles(tbxfolder.Text, FileIO.SearchOption.SearchAllSubDirectories, "*.*")
             ' The ".jpg" and ".jpeg" extensions count as JPEG here; every other file takes the

@@ -43,6 +43,28 @@ Public Class Form1Tests
         Return String.Join(",", list)
     End Function
 
+    ''' <summary>
+    ''' Runs an action that shows a message box over the form, closes the box and returns its text.
+    ''' </summary>
+    Private Shared Function BoxShownBy(ByVal form As Form1, ByVal action As Action) As String
+        Dim shown As String = Nothing
+        Using closer As New Timer With {.Interval = 100}
+            AddHandler closer.Tick,
+                Sub()
+                    For Each box As Form In Application.OpenForms
+                        If box IsNot form Then
+                            shown = box.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(box)
+                            box.Close()
+                            Exit For
+                        End If
+                    Next
+                End Sub
+            closer.Start()
+            action()
+        End Using
+        Return shown
+    End Function
+
     Private Function FilesLeft() As String
         Return Names(Directory.GetFiles(Folder, "*", SearchOption.AllDirectories))
     End Function
@@ -67,6 +89,10 @@ Public Class Form1Tests
         Assert.Equal("big.jpg,large.jpeg,notes.txt,tall.JPG,wide.jpg", Names(form.CheckedListBox1.Items))
         Assert.Equal("notes.txt,tall.JPG,wide.jpg", Names(form.CheckedListBox1.CheckedItems))
         Assert.Equal("5", form.tbxtotal.Text)
+
+        form.tbxMinSize.Text = "abc"
+        Assert.Equal("Min. image size is not a number: abc", BoxShownBy(form, Sub() Raise(form.btngetdata, "OnClick")))
+        Assert.Equal(0, form.CheckedListBox1.Items.Count)
     End Sub
 
     <Fact>
@@ -96,21 +122,6 @@ Public Class Form1Tests
     <Fact>
     Public Sub AboutShowsTheWindowTitle()
         Dim form As New Form1
-        Dim shown As String = Nothing
-        Using closer As New Timer With {.Interval = 100}
-            AddHandler closer.Tick,
-                Sub()
-                    For Each box As Form In Application.OpenForms
-                        If box IsNot form Then
-                            shown = box.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(box)
-                            box.Close()
-                            Exit For
-                        End If
-                    Next
-                End Sub
-            closer.Start()
-            form.AboutToolStripMenuItem.PerformClick()
-        End Using
-        Assert.Equal(form.Text, shown)
+        Assert.Equal(form.Text, BoxShownBy(form, AddressOf form.AboutToolStripMenuItem.PerformClick))
     End Sub
 End Class
