@@ -85,7 +85,7 @@ Public Class Form1
 
     Public Sub DeleteSelected()
         Dim Selected As String
-        For Each Selected In CheckedListBox1.CheckedItems
+        For Each Selected In New Collections.ArrayList(CheckedListBox1.CheckedItems)
             My.Application.DoEvents()
             If File.Exists(Selected.ToString) Then
                 My.Application.DoEvents()
