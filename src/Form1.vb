@@ -137,6 +137,10 @@ Public Class Form1
             MsgBox("Min. image size is not a number: " + tbxMinSize.Text)
             Return
         End Try
+        If Not My.Computer.FileSystem.DirectoryExists(tbxfolder.Text) Then
+            MsgBox("Folder not found: " + tbxfolder.Text)
+            Return
+        End If
 
         For Each foundFile As String In My.Computer.FileSystem.GetFiles(tbxfolder.Text, FileIO.SearchOption.SearchAllSubDirectories, "*.*")
             ' The ".jpg" and ".jpeg" extensions count as JPEG here; every other file takes the

@@ -93,6 +93,11 @@ Public Class Form1Tests
         form.tbxMinSize.Text = "abc"
         Assert.Equal("Min. image size is not a number: abc", BoxShownBy(form, Sub() Raise(form.btngetdata, "OnClick")))
         Assert.Equal(0, form.CheckedListBox1.Items.Count)
+
+        form = ScannedForm(False)
+        form.tbxfolder.Text = ""
+        Assert.Equal("Folder not found: ", BoxShownBy(form, Sub() Raise(form.btngetdata, "OnClick")))
+        Assert.Equal(0, form.CheckedListBox1.Items.Count)
     End Sub
 
     <Fact>
