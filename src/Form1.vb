@@ -87,12 +87,12 @@ Public Class Form1
         Dim Selected As String
         For Each Selected In New Collections.ArrayList(CheckedListBox1.CheckedItems)
             My.Application.DoEvents()
-            If File.Exists(Selected.ToString) Then
+            If File.Exists(Selected) Then
                 My.Application.DoEvents()
                 Try
-                    File.Delete(Selected.ToString)
+                    File.Delete(Selected)
                 Catch
-                    MsgBox("Kan ikke slette filen " + Selected.ToString)
+                    MsgBox("Kan ikke slette filen " + Selected)
                     ' The first failed delete ends the run, so the list is not cleared and the
                     ' remaining checked files are left in place.
                     Exit Sub
