@@ -25,16 +25,10 @@ Public Class Form1
                 MsgBox("Syntax error!" + vbNewLine + "Please use following 4 parameters:" + vbNewLine + "-all/-jpeg -delete/-show 200 c:\temp\test")
                 Me.Close()
             Else
-                Dim i As Integer = 1
-                Dim s As String = ""
                 selection = args(1)
                 action = args(2)
                 tbxMinSize.Text = args(3)
                 tbxfolder.Text = args(4)
-                While i < args.Length
-                    s = s + args(i) + vbNewLine
-                    i = i + 1
-                End While
                 ' Any value other than "-all" leaves non-JPEG files out of the list.
                 If selection = "-all" Then
                     cbxdeletenonjpeg.CheckState = CheckState.Checked
